@@ -85,7 +85,7 @@ Partial Class FrmRandomNumbers
         Me.lblSymbol.Font = New System.Drawing.Font("Microsoft Sans Serif", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblSymbol.Location = New System.Drawing.Point(51, 280)
         Me.lblSymbol.Name = "lblSymbol"
-        Me.lblSymbol.Size = New System.Drawing.Size(67, 58)
+        Me.lblSymbol.Size = New System.Drawing.Size(67, 60)
         Me.lblSymbol.TabIndex = 5
         Me.lblSymbol.Text = "+"
         Me.lblSymbol.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
